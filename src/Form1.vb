@@ -35,11 +35,12 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' Reset first so a normal or invalid result cannot open the differentials of a previous
-        ' run.
+        ' Reset first so a normal or invalid result cannot open the differentials, nor a normal
+        ' gap show the corrected HCO3, of a previous run.
         diff.Enabled = False
         commentbox.Text = ""
         dif = 0
+        cbic = 0
 
 
         ' Henderson-Hasselbalch: pH = 6.1 + log10(HCO3 / (0.03 x CO2)). HCO3 24 and CO2 40 give
@@ -216,7 +217,7 @@ Public Class Form1
             GoTo 10000
         End If
         If ((hco3.Text > 55) And (tt = "Chronic ")) Then
-            result = result + " with concomittent meabolic acidosis"
+            result = result + " with concomittent metabolic alkalosis"
             GoTo 10000
         End If
         If (hco3.Text - xbic) > 2 Then
@@ -256,8 +257,7 @@ Public Class Form1
             cbic = hco3.Text + (ag - 12)
         End If
 
-        ' cbic is set only for a gap above 14. Otherwise it keeps an earlier run's value, or
-        ' Nothing, compared as 0, on the first run.
+        ' cbic is set only for a gap above 14. Otherwise it stays 0 from the reset above.
         If cbic > 27 Then
             result = result + " with concomittent metabolic alkalosis"
         ElseIf cbic < 20 Then
