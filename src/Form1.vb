@@ -41,7 +41,8 @@ Public Class Form1
         commentbox.Text = ""
         dif = 0
         cbic = 0
-
+        ' An entry that is blank or not a number cannot be converted: it is an invalid entry.
+        On Error GoTo 900
 
         ' Henderson-Hasselbalch: pH = 6.1 + log10(HCO3 / (0.03 x CO2)). HCO3 24 and CO2 40 give
         ' 6.1 + log10(20), about 7.40. Int drops any fractional part of both entries first.
@@ -257,10 +258,11 @@ Public Class Form1
             cbic = hco3.Text + (ag - 12)
         End If
 
-        ' cbic is set only for a gap above 14. Otherwise it stays 0 from the reset above.
+        ' cbic is set only for a gap above 14, so only such a gap is compared. Otherwise it stays 0
+        ' from the reset above.
         If cbic > 27 Then
             result = result + " with concomittent metabolic alkalosis"
-        ElseIf cbic < 20 Then
+        ElseIf (ag > 14) And (cbic < 20) Then
             result = result + " with concomittent non-anion gap metabolic acidosis"
         End If
 

@@ -114,9 +114,9 @@ Public Class FormsTests
     <InlineData("7.25", "60", "31", "105", "0", "0", "0", False, "Acute respiratory Acidosis wih concomittent metabolic alkalosis", "Respiratory acidosis")>
     <InlineData("7.29", "120", "56", "105", "0", "0", "0", True, "Chronic respiratory Acidosis with concomittent metabolic alkalosis", "Respiratory acidosis")>
     <InlineData("7.3", "27", "14", "104", "0", "0", "0", True, "Hight Anion Gap Metabolic Acidosis partially compensated by respiratory alkalosis", "High AG metabolic acidosis")>
-    <InlineData("7.3", "27", "14", "115", "20", "0", "0", True, "Normal Anion Gap Metabolic Acidosis with concomittent non-anion gap metabolic acidosis partially compensated by respiratory alkalosis", "Normal AG metabolic acidosis with +ve urine AG")>
-    <InlineData("7.3", "40", "14", "115", "0", "0", "30", False, "Normal Anion Gap Metabolic Acidosis with concomittent non-anion gap metabolic acidosis with concomittent respiratory acidosis", "Normal AG metabolic acidosis with -ve urine AG")>
-    <InlineData("7.3", "20", "14", "115", "0", "0", "0", False, "Normal Anion Gap Metabolic Acidosis with concomittent non-anion gap metabolic acidosis with concomittent respiratory alkalosis", "Incomplete Entry")>
+    <InlineData("7.3", "27", "14", "115", "20", "0", "0", True, "Normal Anion Gap Metabolic Acidosis partially compensated by respiratory alkalosis", "Normal AG metabolic acidosis with +ve urine AG")>
+    <InlineData("7.3", "40", "14", "115", "0", "0", "30", False, "Normal Anion Gap Metabolic Acidosis with concomittent respiratory acidosis", "Normal AG metabolic acidosis with -ve urine AG")>
+    <InlineData("7.3", "20", "14", "115", "0", "0", "0", False, "Normal Anion Gap Metabolic Acidosis with concomittent respiratory alkalosis", "Incomplete Entry")>
     Public Sub AnalyzeBranches(ByVal ph As String, ByVal co2 As String, ByVal hco3 As String, ByVal cl As String,
                                ByVal una As String, ByVal uk As String, ByVal ucl As String, ByVal hh As Boolean,
                                ByVal result As String, ByVal title As String)
