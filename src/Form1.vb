@@ -30,7 +30,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles na.TextChanged
+    Private Sub na_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles na.TextChanged
 
     End Sub
 
@@ -300,7 +300,7 @@ Public Class Form1
         resultbox.Text = result
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hco3.TextChanged
+    Private Sub hco3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hco3.TextChanged
 
     End Sub
 
@@ -320,7 +320,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uk.TextChanged
+    Private Sub uk_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uk.TextChanged
 
     End Sub
 
