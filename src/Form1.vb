@@ -14,7 +14,7 @@ Public Class Form1
     ''' These fields are Object, so arithmetic on them and on the Text values is late-bound. They
     ''' keep their values between Analyze clicks.
     ''' </summary>
-    Dim result, tt, xaph, xcph, absa, absc, xbic, xco2, ag, absco2, uag, cbic, hph, hhph, dif As Object
+    Dim result, tt, xaph, xcph, absa, absc, xbic, xco2, ag, uag, cbic, hph, hhph, dif As Object
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Shows the default Form2 instance and hides this form, so the entries remain.
