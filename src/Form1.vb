@@ -14,7 +14,7 @@ Public Class Form1
     ''' These fields are Object, so arithmetic on them and on the Text values is late-bound. They
     ''' keep their values between Analyze clicks.
     ''' </summary>
-    Dim result, tt, xaph, xcph, absa, absc, xbic, xco2, ag, uag, cbic, hph, hhph, dif As Object
+    Dim result, phase, xaph, xcph, absa, absc, xbic, xco2, ag, uag, cbic, hph, hhph, dif As Object
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Shows the default Form2 instance and hides this form, so the entries remain.
@@ -99,14 +99,14 @@ Public Class Form1
         End If
         ' The nearer expected pH names the phase. A tie counts as Acute.
         If (absa > absc) Then
-            tt = "Chronic "
+            phase = "Chronic "
         Else
-            tt = "Acute "
+            phase = "Acute "
 
 
         End If
-        result = tt + result
-        If tt = "Acute " Then
+        result = phase + result
+        If phase = "Acute " Then
             ' Expected HCO3 falls 2.5 per 10 mmHg if acute and 5 if chronic. CO2 30 gives 21.5 or
             ' 19.
             xbic = 24 - ((40 - co2.Text) / 10 * 2.5)
@@ -192,14 +192,14 @@ Public Class Form1
         End If
 
         If (absa > absc) Then
-            tt = "Chronic "
+            phase = "Chronic "
         Else
-            tt = "Acute "
+            phase = "Acute "
 
 
         End If
-        result = tt + result
-        If (tt = "Acute ") Then
+        result = phase + result
+        If (phase = "Acute ") Then
             ' Expected HCO3 rises 1 per 10 mmHg if acute and 3.5 if chronic. CO2 60 gives 26 or
             ' 31.
             xbic = 24 + (((co2.Text - 40) / 10) * 1)
@@ -207,17 +207,17 @@ Public Class Form1
             xbic = 24 + (((co2.Text - 40) / 10) * 3.5)
         End If
         commentbox.Text = "Expected HCO3: " + Str(xbic)
-        If tt = "Acute " Then
+        If phase = "Acute " Then
             commentbox.Text = commentbox.Text + " (maximum HCO3 30)"
         Else
             commentbox.Text = commentbox.Text + " (maximum HCO3 55)"
         End If
         ' These upper-limit checks run before the plus or minus 2 window and end the run early.
-        If ((hco3.Text > 30) And (tt = "Acute ")) Then
+        If ((hco3.Text > 30) And (phase = "Acute ")) Then
             result = result + " wih concomittent metabolic alkalosis"
             GoTo 10000
         End If
-        If ((hco3.Text > 55) And (tt = "Chronic ")) Then
+        If ((hco3.Text > 55) And (phase = "Chronic ")) Then
             result = result + " with concomittent metabolic alkalosis"
             GoTo 10000
         End If
